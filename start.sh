@@ -9,7 +9,7 @@ mkdir -p logs
 dotnet build src/App.vbproj > logs/build.log 2>&1 || { cat logs/build.log; exit 1; }
 
 PGVERSION=$(ls /usr/lib/postgresql | sort -n | tail -n 1)
-pg_ctlcluster "$PGVERSION" main start 2>/dev/null || pg_ctlcluster "$PGVERSION" main status > /dev/null
+pg_ctlcluster "$PGVERSION" main status > /dev/null 2>&1 || pg_ctlcluster "$PGVERSION" main start
 runuser -u postgres -- psql -qtAc "SELECT 1 FROM pg_roles WHERE rolname = 'addomains'" | grep -q 1 ||
     runuser -u postgres -- psql -qc "CREATE ROLE addomains LOGIN PASSWORD 'addomains'"
 runuser -u postgres -- psql -qtAc "SELECT 1 FROM pg_database WHERE datname = 'addomains'" | grep -q 1 ||

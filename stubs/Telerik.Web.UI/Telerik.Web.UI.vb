@@ -49,7 +49,6 @@ Namespace Telerik.Web.UI
     End Class
 
     Public Enum RadComboBoxFilter
-        None
         Contains
     End Enum
 

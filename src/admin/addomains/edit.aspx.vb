@@ -48,26 +48,23 @@ Public Class admin_addomains_edit
         Return conn
     End Function
 
+    Private Shared Sub FillList(list As ListControl, sql As String, textField As String, valueField As String, conn As NpgsqlConnection)
+        Using cmd As New NpgsqlCommand(sql, conn)
+            Using reader As NpgsqlDataReader = cmd.ExecuteReader()
+                list.DataTextField = textField
+                list.DataValueField = valueField
+                list.DataSource = reader
+                list.DataBind()
+            End Using
+        End Using
+    End Sub
+
     Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
         If IsPostBack Then Return
 
         Using conn As NpgsqlConnection = OpenConnection()
-            Using cmd As New NpgsqlCommand("SELECT SiteID, SiteName FROM Sites ORDER BY SiteName", conn)
-                Using reader As NpgsqlDataReader = cmd.ExecuteReader()
-                    Sites.DataTextField = "SiteName"
-                    Sites.DataValueField = "SiteID"
-                    Sites.DataSource = reader
-                    Sites.DataBind()
-                End Using
-            End Using
-            Using cmd As New NpgsqlCommand("SELECT PrivilegedAccountID, AccountName FROM PrivilegedAccounts ORDER BY AccountName", conn)
-                Using reader As NpgsqlDataReader = cmd.ExecuteReader()
-                    PrivilegedAccountRead.DataTextField = "AccountName"
-                    PrivilegedAccountRead.DataValueField = "PrivilegedAccountID"
-                    PrivilegedAccountRead.DataSource = reader
-                    PrivilegedAccountRead.DataBind()
-                End Using
-            End Using
+            FillList(Sites, "SELECT SiteID, SiteName FROM Sites ORDER BY SiteName", "SiteName", "SiteID", conn)
+            FillList(PrivilegedAccountRead, "SELECT PrivilegedAccountID, AccountName FROM PrivilegedAccounts ORDER BY AccountName", "AccountName", "PrivilegedAccountID", conn)
             Using cmd As New NpgsqlCommand("SELECT ADDomainNetBIOS, FQDN, ADDomainLDAP, SiteID, PrivilegedAccountReadID, DefaultDomain, UsedForAuthentication, LDAP FROM ADDomains WHERE ADDomainID = @ADDomainID", conn)
                 cmd.Parameters.AddWithValue("ADDomainID", ADDomainID)
                 Using reader As NpgsqlDataReader = cmd.ExecuteReader()

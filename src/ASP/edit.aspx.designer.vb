@@ -89,9 +89,9 @@ Namespace ASP
         End Function
 
         <DebuggerNonUserCode()>
-        Private Function __BuildControlPrivilegedAccountWriteUpdated() As Telerik.Web.UI.AjaxUpdatedControl
+        Private Function __BuildControlPrivilegedAccountReadUpdated() As Telerik.Web.UI.AjaxUpdatedControl
             Dim ctrl As New Telerik.Web.UI.AjaxUpdatedControl()
-            ctrl.ControlID = "PrivilegedAccountWrite"
+            ctrl.ControlID = "PrivilegedAccountRead"
             ctrl.UpdatePanelRenderMode = UpdatePanelRenderMode.Inline
             Return ctrl
         End Function
@@ -100,8 +100,8 @@ Namespace ASP
         Private Sub __BuildControlUpdatedControls(collection As Telerik.Web.UI.AjaxUpdatedControlsCollection)
             Dim saveButtonUpdated As Telerik.Web.UI.AjaxUpdatedControl = __BuildControlSaveButtonUpdated()
             collection.Add(saveButtonUpdated)
-            Dim accountWriteUpdated As Telerik.Web.UI.AjaxUpdatedControl = __BuildControlPrivilegedAccountWriteUpdated()
-            collection.Add(accountWriteUpdated)
+            Dim accountReadUpdated As Telerik.Web.UI.AjaxUpdatedControl = __BuildControlPrivilegedAccountReadUpdated()
+            collection.Add(accountReadUpdated)
         End Sub
 
         <DebuggerNonUserCode()>

@@ -18,7 +18,7 @@
             <telerik:AjaxSetting AjaxControlID="SaveButton">
                 <UpdatedControls>
                     <telerik:AjaxUpdatedControl ControlID="SaveButton" UpdatePanelRenderMode="Inline" />
-                    <telerik:AjaxUpdatedControl ControlID="PrivilegedAccountWrite" UpdatePanelRenderMode="Inline" />
+                    <telerik:AjaxUpdatedControl ControlID="PrivilegedAccountRead" UpdatePanelRenderMode="Inline" />
                 </UpdatedControls>
             </telerik:AjaxSetting>
         </AjaxSettings>

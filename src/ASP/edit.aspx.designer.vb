@@ -59,14 +59,12 @@ Namespace ASP
             Head1 = ctrl
             ctrl.ID = "Head1"
             Dim link As HtmlLink = __BuildControlStylesheetLink()
-            Dim title As HtmlTitle
-            Dim headLiteral As Literal
             Dim parser As IParserAccessor = ctrl
             parser.AddParsedSubObject(link)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/jquery-1.9.1.min.js""></script>" & vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/cs_library-8136.min.js""></script>" & vbCrLf & "    "))
-            title = __BuildControlTitle()
+            Dim title As HtmlTitle = __BuildControlTitle()
             parser.AddParsedSubObject(title)
-            headLiteral = __BuildControllitHead()
+            Dim headLiteral As Literal = __BuildControllitHead()
             parser.AddParsedSubObject(headLiteral)
             Return ctrl
         End Function
@@ -542,14 +540,12 @@ Namespace ASP
         Private Sub __BuildControlTree(page As admin_addomains_edit_aspx)
             page.ViewStateEncryptionMode = ViewStateEncryptionMode.Always
             InitializeCulture()
-            Dim head As HtmlHead
-            Dim form As HtmlForm
             Dim parser As IParserAccessor = page
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf))
-            head = __BuildControlHead1()
+            Dim head As HtmlHead = __BuildControlHead1()
             parser.AddParsedSubObject(head)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<body>" & vbCrLf & "    "))
-            form = __BuildControlform1()
+            Dim form As HtmlForm = __BuildControlform1()
             parser.AddParsedSubObject(form)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>"))
         End Sub
